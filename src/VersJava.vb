@@ -397,3 +397,91 @@ Public Enum TTypTiersV As Integer
 	<XmlEnum("02")> Item02 = 1
 	<XmlEnum("03")> Item03 = 2
 End Enum
+Public Class Base_Texte10
+	<XmlAttribute()> _
+	Public V As String
+End Class
+Public Class Base_Texte30
+	<XmlAttribute()> _
+	Public V As String
+End Class
+Public Class Base_Texte32
+	<XmlAttribute()> _
+	Public V As String
+End Class
+Public Class Base_Texte38
+	<XmlAttribute()> _
+	Public V As String
+End Class
+Public Class Base_Alphanum4
+	<XmlAttribute()> _
+	Public V As String
+End Class
+Public Class Base_Num2
+	<XmlAttribute()> _
+	Public V As String
+End Class
+Public Class Base_Num3
+	<XmlAttribute()> _
+	Public V As String
+End Class
+Public Class Base_Booleen
+	<XmlAttribute()> _
+	Public V As Boolean
+End Class
+Public Class Base_Montant
+	<XmlAttribute()> _
+	Public V As Decimal
+End Class
+Public Class Base_Date
+	<XmlAttribute(DataType:="date")> _
+	Public V As Date
+End Class
+Public Class TTypGrp
+	<XmlAttribute()> _
+	Public V As TTypGrpV
+End Class
+Public Class TAvance
+	<XmlAttribute()> _
+	Public V As TAvanceV
+End Class
+Public Class TTypTiers
+	<XmlAttribute()> _
+	Public V As TTypTiersV
+End Class
+Public Class TCatTiers
+	<XmlAttribute()> _
+	Public V As TCatTiersV
+End Class
+Public Class TNatJur
+	<XmlAttribute()> _
+	Public V As TNatJurV
+End Class
+Public Class TNatIdTiers
+	<XmlAttribute()> _
+	Public V As TNatIdTiersV
+End Class
+Public Class TPJReferenceSupport
+	<XmlAttribute()> _
+	Public V As TPJReferenceSupportV
+End Class
+Public Class TPJReference
+	<XmlElement(Form:=Xml.Schema.XmlSchemaForm.Unqualified)> _
+	Public Support As TPJReferenceSupport
+	<XmlElement(Form:=Xml.Schema.XmlSchemaForm.Unqualified)> _
+	Public IdUnique As Base_Texte50
+	<XmlElement(Form:=Xml.Schema.XmlSchemaForm.Unqualified)> _
+	Public NomPJ As Base_Texte250
+End Class
+Public Class TTiers
+	<XmlElement(Form:=Xml.Schema.XmlSchemaForm.Unqualified)> _
+	Public IdTiers As Base_Texte30
+	<XmlElement(Form:=Xml.Schema.XmlSchemaForm.Unqualified)> _
+	Public NatIdTiers As TNatIdTiers
+	<XmlElement(Form:=Xml.Schema.XmlSchemaForm.Unqualified)> _
+	Public CatTiers As TCatTiers
+	<XmlElement(Form:=Xml.Schema.XmlSchemaForm.Unqualified)> _
+	Public NatJur As TNatJur
+	<XmlElement(Form:=Xml.Schema.XmlSchemaForm.Unqualified)> _
+	Public TypTiers As TTypTiers
+End Class
